@@ -304,9 +304,9 @@ Public Class frmMain
         Dim lines As String() = Split(mytext, vbNewLine)
         Dim lineCount, firstLine As Integer
         Dim line As String = ""
-        ' A first line that is not numeric is treated as a header, and data starts at index 1;
-        ' otherwise data starts at index 0.
-        If Not IsNumeric(lines(0)) Then
+        ' A first line whose first field is not numeric is treated as a header, and data starts at
+        ' index 1; otherwise data starts at index 0.
+        If Not IsNumeric(Split(lines(0), " ")(0)) Then
             firstLine = 1
         End If
 
