@@ -53,8 +53,9 @@ Public Module SerialEvents
             Dim t As Type = form.GetType()
             Do While t IsNot Nothing
                 For Each field As FieldInfo In t.GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-                    If GetType(SerialPort).IsAssignableFrom(field.FieldType) AndAlso field.GetValue(form) IsNot Nothing Then
-                        ports.Add(DirectCast(field.GetValue(form), SerialPort))
+                    If GetType(SerialPort).IsAssignableFrom(field.FieldType) Then
+                        Dim port As SerialPort = DirectCast(field.GetValue(form), SerialPort)
+                        If port IsNot Nothing Then ports.Add(port)
                     End If
                 Next
                 t = t.BaseType
