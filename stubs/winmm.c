@@ -57,9 +57,7 @@ static void *run(void *arg)
         while (clock_nanosleep(CLOCK_MONOTONIC, TIMER_ABSTIME, &due, NULL) == EINTR)
             ;
         pthread_mutex_lock(&lock);
-        go = is_running(t);
-        if (go && !t->periodic)
-            take_out(t);
+        go = t->periodic ? is_running(t) : take_out(t);
         pthread_mutex_unlock(&lock);
         if (!go)
             break;
