@@ -132,8 +132,13 @@ Public Class frmMain
             SerialPort1.DataBits = 8
             Application.DoEvents()      'This is a trick to prevent unhandled error in IO.ports2.vb
             Thread.Sleep(100)           'when multiple ports are present, and you specify baud of 9600 first then 
+            Try
+                SerialPort1.Open()
+            Catch ex As Exception
+                MessagesLbl.Text = ex.Message
+                Exit Sub
+            End Try
             connected = True
-            SerialPort1.Open()
             btnConnect1.Text = "Live"
             btnConnect1.BackColor = Color.Coral
 

@@ -38,6 +38,18 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub OpeningAPortThatIsGoneSaysWhyAndStaysClosed()
+        Using form As frmMain = ShowMain()
+            form.cmbPort1.Text = Path.Combine(Path.GetTempPath(), "ttyGone" & Guid.NewGuid().ToString("N"))
+            form.MessagesLbl.Text = ""
+            form.btnConnect1.PerformClick()
+            Assert.NotEqual("", form.MessagesLbl.Text)
+            Assert.Equal("Open", form.btnConnect1.Text)
+            Assert.False(form.SerialPort1.IsOpen)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LoadToMemoryWithoutDataSaysSo()
         Using form As frmMain = ShowMain()
             Dim message As String = Nothing
