@@ -330,7 +330,7 @@ Public Class frmMain
         data1(0) = CDbl(Split(lines(firstLine), " ")(1)) * 25000
 
         For i = 0 To lineCount - 1                      '### retrieve first value from asc file
-            If lines(i) = "" Then
+            If lines(i + firstLine + 1) = "" Then
                 'skip it
             Else
                 data0(i + 1) = CDbl(Split(lines(i + firstLine + 1), " ")(0)) * 25000  '### retrieve first value from asc file

@@ -26,12 +26,13 @@ Public Class MainFormTests
     End Sub
 
     <Theory>
-    <InlineData("header" & vbCrLf)>
-    <InlineData("")>
-    Public Sub LoadToMemoryListsTheFrameSpeeds_WithOrWithoutHeader(ByVal header As String)
+    <InlineData("header" & vbCrLf, "")>
+    <InlineData("", "")>
+    <InlineData("header" & vbCrLf, vbCrLf)>
+    Public Sub LoadToMemoryListsTheFrameSpeeds_WithOrWithoutHeader_SkippingABlankLine(ByVal header As String, ByVal blank As String)
         Using form As frmMain = ShowMain()
             Enable(form.Button2)
-            form.TextBox1.Text = header & Data
+            form.TextBox1.Text = header & Data & blank
             form.Button2.PerformClick()
             Assert.Equal("J010000 J1-5000" & vbCrLf & "J010000 J1-5000" & vbCrLf & "J00 J10" & vbCrLf, form.TextBox2.Text)
         End Using
