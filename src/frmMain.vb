@@ -382,12 +382,13 @@ Public Class frmMain
     End Function
 
     ''' <summary>
-    ''' Steps the frame once toward the end for the current direction, clamped to 0..movelength. It
-    ''' then sets valchanged so the next AdvanceDMX call sends a command.
+    ''' Sets valchanged, then steps the frame once toward the end for the current direction, clamped
+    ''' to 0..movelength, so the AdvanceDMX call that the frame change raises sends a command.
     ''' </summary>
     Private Sub DMXTimer_Timer()
 
         Try
+            valchanged = True
             If dmxdir = "fwd" Then
                 If DMXFrame.Variable < movelength Then
                     DMXFrame.Variable += 1
@@ -405,7 +406,6 @@ Public Class frmMain
             End If
 
 
-            valchanged = True
         Catch
             MsgBox("DMXTimer_update variable failed")
 

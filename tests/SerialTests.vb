@@ -92,19 +92,22 @@ Public Class SerialTests
         form.DMXTimerInpt.Value = 20
     End Sub
 
-    ''' <summary>Reverse play negates the speeds; both runs end with the axes stopped.</summary>
+    ''' <summary>
+    ''' Each tick sends the speeds of the frame it reaches, from the first tick on; reverse play negates
+    ''' them. Both runs end with the axes stopped.
+    ''' </summary>
     <Theory>
-    <InlineData(True, "J00 J10")>
-    <InlineData(False, "J0-10000 J15000")>
-    Public Sub PlaybackSendsTheFrameSpeeds_ThenStopsAndTimesTheRun(ByVal forward As Boolean, ByVal speeds As String)
+    <InlineData(True, "J010000 J1-5000", "J00 J10")>
+    <InlineData(False, "J00 J10", "J0-10000 J15000")>
+    Public Sub PlaybackSendsTheFrameSpeeds_ThenStopsAndTimesTheRun(ByVal forward As Boolean, ByVal first As String, ByVal second As String)
         LoadFrames()
         Dim run As Button = If(forward, form.DMXFwdBtn, form.DMXRevBtn)
         run.PerformClick()
         Assert.True(WaitFor(Function() form.TimeElapsedLbl.Text <> "0000"))
-        Assert.Equal({"S0 S1", "A01000000000 A11000000000", speeds, "J00 J10"}, controller.WaitLines(4))
+        Assert.Equal({"S0 S1", "A01000000000 A11000000000", first, second, "J00 J10"}, controller.WaitLines(5))
         Assert.True(Integer.Parse(form.TimeElapsedLbl.Text) > 0)
         Pump(100)
-        Assert.Equal(4, controller.Lines().Length)
+        Assert.Equal(5, controller.Lines().Length)
     End Sub
 
     <Fact>
