@@ -211,7 +211,7 @@ Public Class frmMain
 
                 ReceivedText1(SerialPort1.ReadLine)
             End If
-            If SerialPort1.ReadBufferSize > 0 Then
+            If SerialPort1.BytesToRead > 0 Then
                 ReceivedText1(SerialPort1.ReadLine)
             End If
         Catch ex As Exception
@@ -439,6 +439,7 @@ Public Class frmMain
                 Try
                     Me.Invoke(New MethodInvoker(AddressOf AdvanceDMX))
                 Catch
+                    timeKillEvent(DMXTimer)
                 End Try
             Else
                 If valchanged Then
