@@ -561,7 +561,7 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub GoToInpt_ValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GoTo0Inpt.KeyDown, GoTo1Inpt.KeyDown, GoTo2Inpt.KeyDown, GoTo3Inpt.KeyDown
+    Private Sub GoToInpt_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GoTo0Inpt.KeyDown, GoTo1Inpt.KeyDown, GoTo2Inpt.KeyDown, GoTo3Inpt.KeyDown
         If e.KeyCode = Keys.Enter Then
             Dim num = sender.tag
             Dim GoToInputs() As Object = {GoTo0Inpt, GoTo1Inpt, GoTo2Inpt, GoTo3Inpt}
@@ -604,7 +604,7 @@ Public Class frmMain
     ''' <summary>
     ''' Only axes 0 and 1 are wired, and the command line here has just two slots.
     ''' </summary>
-    Private Sub AccelInpt_ValueChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Accel0Inpt.KeyDown, Accel1Inpt.KeyDown
+    Private Sub AccelInpt_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Accel0Inpt.KeyDown, Accel1Inpt.KeyDown
         If e.KeyCode = Keys.Enter Then
             Dim num = sender.Tag
             Dim AccelInputs() As Object = {Accel0Inpt, Accel1Inpt, Accel2Inpt, Accel3Inpt}
