@@ -566,7 +566,7 @@ Public Class frmMain
             Dim num = sender.tag
             Dim GoToInputs() As Object = {GoTo0Inpt, GoTo1Inpt, GoTo2Inpt, GoTo3Inpt}
             Dim JogInputs() As Object = {JogAccel0, JogAccel1, JogAccel2, JogAccel3}
-            Dim Acceltxt() As String = {"G0", "G1", "G2", "G3"}
+            Dim GoTotxt() As String = {"G0", "G1", "G2", "G3"}
             Dim goValue As String
             If SerialPort1.IsOpen Then
                 ' Manual commands cancel playback so that no later tick sends frame speeds after
@@ -582,17 +582,17 @@ Public Class frmMain
                         ' A command line has four space-separated slots, one per axis in order.
                         ' The chosen axis's command fills its own slot and the other slots carry
                         ' gg.
-                        SerialPort1.WriteLine(Acceltxt(num) & goValue & " gg gg gg")
-                        MsgsSent.Text = Acceltxt(num) & goValue & " gg gg gg"
+                        SerialPort1.WriteLine(GoTotxt(num) & goValue & " gg gg gg")
+                        MsgsSent.Text = GoTotxt(num) & goValue & " gg gg gg"
                     Case 1
-                        SerialPort1.WriteLine("gg " & Acceltxt(num) & goValue & " gg gg")
-                        MsgsSent.Text = "gg " & Acceltxt(num) & goValue & " gg gg"
+                        SerialPort1.WriteLine("gg " & GoTotxt(num) & goValue & " gg gg")
+                        MsgsSent.Text = "gg " & GoTotxt(num) & goValue & " gg gg"
                     Case 2
-                        SerialPort1.WriteLine("gg gg " & Acceltxt(num) & goValue & " gg")
-                        MsgsSent.Text = "gg gg " & Acceltxt(num) & goValue & " gg"
+                        SerialPort1.WriteLine("gg gg " & GoTotxt(num) & goValue & " gg")
+                        MsgsSent.Text = "gg gg " & GoTotxt(num) & goValue & " gg"
                     Case 3
-                        SerialPort1.WriteLine("gg gg gg " & Acceltxt(num) & goValue)
-                        MsgsSent.Text = "gg gg gg " & Acceltxt(num) & goValue
+                        SerialPort1.WriteLine("gg gg gg " & GoTotxt(num) & goValue)
+                        MsgsSent.Text = "gg gg gg " & GoTotxt(num) & goValue
                 End Select
             End If
             e.Handled = True
