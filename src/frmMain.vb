@@ -308,7 +308,6 @@ Public Class frmMain
         ' Only CRLF separates lines, so a file with bare LF endings arrives as a single line.
         Dim lines As String() = Split(mytext, vbNewLine)
         Dim lineCount, firstLine As Integer
-        Dim line As String = ""
         ' A first line whose first field is not numeric is treated as a header, and data starts at
         ' index 1; otherwise data starts at index 0.
         If Not IsNumeric(Split(lines(0), " ")(0)) Then
@@ -565,7 +564,6 @@ Public Class frmMain
         If e.KeyCode = Keys.Enter Then
             Dim num = sender.tag
             Dim GoToInputs() As Object = {GoTo0Inpt, GoTo1Inpt, GoTo2Inpt, GoTo3Inpt}
-            Dim JogInputs() As Object = {JogAccel0, JogAccel1, JogAccel2, JogAccel3}
             Dim GoTotxt() As String = {"G0", "G1", "G2", "G3"}
             Dim goValue As String
             If SerialPort1.IsOpen Then
@@ -647,7 +645,6 @@ Public Class frmMain
     Private Sub ZeroButtons_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Zero0Btn.Click, Zero1btn.Click, Zero2Btn.Click, Zero3Btn.Click
         If SerialPort1.IsOpen Then
             Dim ButtonTAG As Object = sender.tag
-            Dim Myaxis() As String = {"Z0", "Z1", "Z2", "Z3"}
 
             Select Case ButtonTAG
                 Case 0
@@ -669,7 +666,6 @@ Public Class frmMain
     Private Sub JogLeftBtn_Down(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Jog0LeftBtn.MouseDown, Jog1Leftbtn.MouseDown, Jog2LeftBtn.MouseDown, Jog3LeftBtn.MouseDown
         Dim JogInputs() As Object = {Vel0Inpt, Vel1Inpt, Vel2Inpt, Vel3Inpt}
         Dim Jogtxt() As String = {"J0", "J1", "J2", "J3"}
-        Dim Accelval As String
 
 
         Dim num As Object = sender.tag
@@ -684,20 +680,16 @@ Public Class frmMain
 
             Select Case num
                 Case 0
-                    Accelval = JogAccel0.Value
                     SerialPort1.WriteLine(Jogtxt(num) & JogVal & " gg gg gg")
                     MsgsSent.Text = Jogtxt(num) & JogVal & " gg gg gg"
                 Case 1
-                    Accelval = JogAccel1.Value
                     SerialPort1.WriteLine("gg " & Jogtxt(num) & JogVal & " gg gg")
                     MsgsSent.Text = "gg " & Jogtxt(num) & JogVal & " gg gg"
 
                 Case 2
-                    Accelval = JogAccel2.Value
                     SerialPort1.WriteLine("gg gg " & Jogtxt(num) & JogVal & " gg")
                     MsgsSent.Text = "gg gg " & Jogtxt(num) & JogVal & " gg"
                 Case 3
-                    Accelval = JogAccel3.Value
                     SerialPort1.WriteLine("gg gg gg " & Jogtxt(num) & JogVal)
                     MsgsSent.Text = "gg gg gg " & Jogtxt(num) & JogVal
 
@@ -741,7 +733,6 @@ Public Class frmMain
         '*******  Establish Jog buttons actions
         Dim JogInputs() As Object = {Vel0Inpt, Vel1Inpt, Vel2Inpt, Vel3Inpt}
         Dim Jogtxt() As String = {"J0", "J1", "J2", "J3"}
-        Dim Accelval As String
 
 
         Dim num As Object = sender.tag
@@ -756,19 +747,15 @@ Public Class frmMain
 
             Select Case num
                 Case 0
-                    Accelval = JogAccel0.Value
                     SerialPort1.WriteLine(Jogtxt(num) & JogVal & " gg gg gg")
                     MsgsSent.Text = Jogtxt(num) & JogVal & " gg gg gg"
                 Case 1
-                    Accelval = JogAccel1.Value
                     SerialPort1.WriteLine("gg " & Jogtxt(num) & JogVal & " gg gg")
                     MsgsSent.Text = "gg " & Jogtxt(num) & JogVal & " gg gg"
                 Case 2
-                    Accelval = JogAccel2.Value
                     SerialPort1.WriteLine("gg gg " & Jogtxt(num) & JogVal & " gg")
                     MsgsSent.Text = "gg gg " & Jogtxt(num) & JogVal & " gg"
                 Case 3
-                    Accelval = JogAccel3.Value
                     SerialPort1.WriteLine("gg gg gg " & Jogtxt(num) & JogVal)
                     MsgsSent.Text = "gg gg gg " & Jogtxt(num) & JogVal
             End Select
